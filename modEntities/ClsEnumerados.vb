@@ -1,0 +1,144 @@
+''' <summary>
+''' Lists read from the database once and kept for the whole program. Setting a list to Nothing
+''' makes its next read load it again.
+''' </summary>
+Public Class ClsEnumerados
+
+    ''' <summary>Access levels; a smaller value is a higher level (Total is the highest).</summary>
+    Public Enum Acceso
+        Total = 0
+        Administrador = 1
+        Alto = 2
+        Gestion = 3
+        Medio = 4
+        Bajo = 5
+        MuyBajo = 6
+    End Enum
+
+    Private Shared _Instancia As ClsEnumerados
+    Public Shared Property Instancia As ClsEnumerados
+        Get
+            If _Instancia Is Nothing Then _Instancia = New ClsEnumerados
+            Return _Instancia
+        End Get
+        Set(value As ClsEnumerados)
+            _Instancia = value
+        End Set
+    End Property
+
+    Private ReadOnly Property Conexion As MySqlConnection
+        Get
+            Return ClsVariablesSesion.Instancia.getConn
+        End Get
+    End Property
+
+    ''' <summary>The declared length of a text column, e.g. for a TextBox's MaxLength.</summary>
+    Public Function getLengthColumn(tabla As String, columna As String) As Integer
+        Using cmd As New MySqlCommand("SELECT CHARACTER_MAXIMUM_LENGTH FROM information_schema.COLUMNS WHERE TABLE_SCHEMA = DATABASE() AND TABLE_NAME = @tabla AND COLUMN_NAME = @columna", Conexion)
+            cmd.Parameters.AddWithValue("@tabla", tabla)
+            cmd.Parameters.AddWithValue("@columna", columna)
+            Dim largo = cmd.ExecuteScalar()
+            Return If(largo Is Nothing OrElse largo Is DBNull.Value, 0, CInt(largo))
+        End Using
+    End Function
+
+#Region "Usuarios, roles, sucursales y parámetros"
+    Private _lst_Usuario As List(Of usuario)
+    Public Property lst_Usuario As List(Of usuario)
+        Get
+            If _lst_Usuario Is Nothing Then _lst_Usuario = usuario.FillList(Conexion)
+            Return _lst_Usuario
+        End Get
+        Set(value As List(Of usuario))
+            _lst_Usuario = value
+        End Set
+    End Property
+
+    Private _RolesTodos As List(Of rol)
+    Public Property RolesTodos As List(Of rol)
+        Get
+            If _RolesTodos Is Nothing Then _RolesTodos = rol.FillList(Conexion)
+            Return _RolesTodos
+        End Get
+        Set(value As List(Of rol))
+            _RolesTodos = value
+        End Set
+    End Property
+
+    ''' <summary>The roles that are not web roles (es_web = "1").</summary>
+    Public Property Roles As List(Of rol)
+        Get
+            Return RolesTodos.FindAll(Function(r) Not r.v_esWeb)
+        End Get
+        Set(value As List(Of rol))
+            RolesTodos = value
+        End Set
+    End Property
+
+    Private _Usuario_Roles As List(Of usuario_rol)
+    Public Property Usuario_Roles As List(Of usuario_rol)
+        Get
+            If _Usuario_Roles Is Nothing Then _Usuario_Roles = usuario_rol.FillList(Conexion)
+            Return _Usuario_Roles
+        End Get
+        Set(value As List(Of usuario_rol))
+            _Usuario_Roles = value
+        End Set
+    End Property
+
+    Private _lst_Usuario_Sucursal As List(Of usuario_sucursal)
+    Public Property lst_Usuario_Sucursal As List(Of usuario_sucursal)
+        Get
+            If _lst_Usuario_Sucursal Is Nothing Then _lst_Usuario_Sucursal = usuario_sucursal.FillList(Conexion)
+            Return _lst_Usuario_Sucursal
+        End Get
+        Set(value As List(Of usuario_sucursal))
+            _lst_Usuario_Sucursal = value
+        End Set
+    End Property
+
+    Private _lst_Sucursal As List(Of sucursal)
+    Public Property lst_Sucursal As List(Of sucursal)
+        Get
+            If _lst_Sucursal Is Nothing Then _lst_Sucursal = sucursal.FillList(Conexion)
+            Return _lst_Sucursal
+        End Get
+        Set(value As List(Of sucursal))
+            _lst_Sucursal = value
+        End Set
+    End Property
+
+    Private _Empresas As List(Of empresa)
+    Public Property Empresas As List(Of empresa)
+        Get
+            If _Empresas Is Nothing Then _Empresas = empresa.FillList(Conexion)
+            Return _Empresas
+        End Get
+        Set(value As List(Of empresa))
+            _Empresas = value
+        End Set
+    End Property
+
+    Private _lst_Parametros As List(Of parametro)
+    Public Property lst_Parametros As List(Of parametro)
+        Get
+            If _lst_Parametros Is Nothing Then _lst_Parametros = parametro.FillList(Conexion)
+            Return _lst_Parametros
+        End Get
+        Set(value As List(Of parametro))
+            _lst_Parametros = value
+        End Set
+    End Property
+
+    ''' <summary>The same list as lst_Parametros.</summary>
+    Public Property lstParametros As List(Of parametro)
+        Get
+            Return lst_Parametros
+        End Get
+        Set(value As List(Of parametro))
+            lst_Parametros = value
+        End Set
+    End Property
+#End Region
+
+End Class
