@@ -141,4 +141,94 @@ Public Class ClsEnumerados
     End Property
 #End Region
 
+#Region "Formularios, restricciones y categorías"
+    Private _Formularios As List(Of formulario)
+    Public Property Formularios As List(Of formulario)
+        Get
+            If _Formularios Is Nothing Then _Formularios = formulario.FillList(Conexion)
+            Return _Formularios
+        End Get
+        Set(value As List(Of formulario))
+            _Formularios = value
+        End Set
+    End Property
+
+    Private _Formularios_Roles As List(Of formulario_rol)
+    Public Property Formularios_Roles As List(Of formulario_rol)
+        Get
+            If _Formularios_Roles Is Nothing Then _Formularios_Roles = formulario_rol.FillList(Conexion)
+            Return _Formularios_Roles
+        End Get
+        Set(value As List(Of formulario_rol))
+            _Formularios_Roles = value
+        End Set
+    End Property
+
+    Private _lstFormularioGrupo As List(Of formulario_grupo)
+    Public Property lstFormularioGrupo As List(Of formulario_grupo)
+        Get
+            If _lstFormularioGrupo Is Nothing Then _lstFormularioGrupo = formulario_grupo.FillList(Conexion)
+            Return _lstFormularioGrupo
+        End Get
+        Set(value As List(Of formulario_grupo))
+            _lstFormularioGrupo = value
+        End Set
+    End Property
+
+    Private _lst_formulario_argumento As List(Of formulario_argumento)
+    Public Property lst_formulario_argumento As List(Of formulario_argumento)
+        Get
+            If _lst_formulario_argumento Is Nothing Then _lst_formulario_argumento = formulario_argumento.FillList(Conexion)
+            Return _lst_formulario_argumento
+        End Get
+        Set(value As List(Of formulario_argumento))
+            _lst_formulario_argumento = value
+        End Set
+    End Property
+
+    Private _lstProyecto As List(Of proyecto)
+    Public Property lstProyecto As List(Of proyecto)
+        Get
+            If _lstProyecto Is Nothing Then _lstProyecto = proyecto.FillList(Conexion)
+            Return _lstProyecto
+        End Get
+        Set(value As List(Of proyecto))
+            _lstProyecto = value
+        End Set
+    End Property
+
+    Private _lst_RolRestriccion As List(Of rol_restriccion)
+    Public Property lst_RolRestriccion As List(Of rol_restriccion)
+        Get
+            If _lst_RolRestriccion Is Nothing Then _lst_RolRestriccion = rol_restriccion.FillList(Conexion)
+            Return _lst_RolRestriccion
+        End Get
+        Set(value As List(Of rol_restriccion))
+            _lst_RolRestriccion = value
+        End Set
+    End Property
+
+    Private _lst_RolRestriccionSeccion As List(Of rol_restriccion_seccion)
+    Public Property lst_RolRestriccionSeccion As List(Of rol_restriccion_seccion)
+        Get
+            If _lst_RolRestriccionSeccion Is Nothing Then _lst_RolRestriccionSeccion = rol_restriccion_seccion.FillList(Conexion)
+            Return _lst_RolRestriccionSeccion
+        End Get
+        Set(value As List(Of rol_restriccion_seccion))
+            _lst_RolRestriccionSeccion = value
+        End Set
+    End Property
+
+    Private _lst_Rubro As List(Of rubro)
+    Public Property lst_Rubro As List(Of rubro)
+        Get
+            If _lst_Rubro Is Nothing Then _lst_Rubro = rubro.FillList(Conexion)
+            Return _lst_Rubro
+        End Get
+        Set(value As List(Of rubro))
+            _lst_Rubro = value
+        End Set
+    End Property
+#End Region
+
 End Class

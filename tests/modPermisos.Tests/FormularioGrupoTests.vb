@@ -1,0 +1,48 @@
+Public Class FormularioGrupoTests
+
+    Public Sub New()
+        Sesion.Conectar()
+    End Sub
+
+    Private Function Contar(tabla As String, formularioId As Integer) As Long
+        Return CLng(Consultar("SELECT COUNT(*) FROM " & tabla & " WHERE " & If(tabla = "formulario", "id", "formulario_id") & " = @p0", formularioId))
+    End Function
+
+    <Fact>
+    Public Sub PersistirFormulario_GuardaConArgumentosYBorraEnCascada()
+        Dim cls As New ClsFormularioGrupo
+        With cls.Formulario
+            .nombre_form = "FrmPrueba" : .detalle = "Prueba" : .observacion = "" : .tooltip = ""
+            .formulario_grupo_id = 7 : .proyecto_id = 1
+            .lst_FormularioArgumento.Add(New formulario_argumento With {.argumento = "ClsVariablesSesion.Instancia"})
+            .lst_FormularioArgumento.Add(New formulario_argumento With {.argumento = "True"})
+        End With
+        cls.IniciarTrn()
+        cls.PersistirFormulario()
+        cls.gettrn.Commit()
+
+        Dim id = cls.Formulario.id
+        Assert.True(id > 0)
+        Dim f = ClsEnumerados.Instancia.Formularios.Find(Function(x) x.id = id)
+        Assert.Equal("ClsVariablesSesion.Instancia, True", f.v_argumentos)
+        Assert.Equal("Configuración / Menú y formularios - Prueba", f.v_GrupoYFormulario)
+
+        Call New formulario_rol With {.formulario_id = id, .rol_id = 2}.Insert(cls.getConn, Nothing)
+        cls.Formulario = f
+        f.EstadoFila = "D"c
+        cls.IniciarTrn()
+        cls.PersistirFormulario()
+        cls.gettrn.Commit()
+        Assert.Equal(0L, Contar("formulario", id) + Contar("formulario_argumento", id) + Contar("formulario_rol", id))
+    End Sub
+
+    <Fact>
+    Public Sub ArmarArbolFormularioGrupo_AnidaLosGruposPorOrden()
+        Dim tv As New TreeView
+        Call New ClsFormularioGrupo().ArmarArbolFormularioGrupo(tv)
+
+        Assert.Equal({"1 - SEGURIDAD", "2 - CONFIGURACION"}, tv.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
+        Assert.Equal({"1 - USUARIOS", "2 - AUTORIZACIONES", "3 - RESTRICCIONES", "4 - AUDITORIA"}, tv.Nodes(0).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
+    End Sub
+
+End Class
