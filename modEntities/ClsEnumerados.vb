@@ -231,4 +231,70 @@ Public Class ClsEnumerados
     End Property
 #End Region
 
+#Region "Log y autorizaciones"
+    Private _lstLogCategoria As List(Of log_categoria)
+    Public Property lstLogCategoria As List(Of log_categoria)
+        Get
+            If _lstLogCategoria Is Nothing Then _lstLogCategoria = log_categoria.FillList(Conexion)
+            Return _lstLogCategoria
+        End Get
+        Set(value As List(Of log_categoria))
+            _lstLogCategoria = value
+        End Set
+    End Property
+
+    Private _lstLogCategoriaRol As List(Of log_categoria_rol)
+    Public Property lstLogCategoriaRol As List(Of log_categoria_rol)
+        Get
+            If _lstLogCategoriaRol Is Nothing Then _lstLogCategoriaRol = log_categoria_rol.FillList(Conexion)
+            Return _lstLogCategoriaRol
+        End Get
+        Set(value As List(Of log_categoria_rol))
+            _lstLogCategoriaRol = value
+        End Set
+    End Property
+
+    ''' <summary>The root categories; each holds its children in lstLogCategoria.</summary>
+    Private _lstArbolLogCategoria As List(Of log_categoria)
+    Public Property lstArbolLogCategoria As List(Of log_categoria)
+        Get
+            If _lstArbolLogCategoria Is Nothing Then _lstArbolLogCategoria = lstLogCategoria.FindAll(Function(c) c.log_categoria_padre_id = 0)
+            Return _lstArbolLogCategoria
+        End Get
+        Set(value As List(Of log_categoria))
+            _lstArbolLogCategoria = value
+        End Set
+    End Property
+
+    Private _lst_usuarioAutorizado As List(Of usuario_autorizado)
+    Public Property lst_usuarioAutorizado As List(Of usuario_autorizado)
+        Get
+            If _lst_usuarioAutorizado Is Nothing Then _lst_usuarioAutorizado = usuario_autorizado.FillList(Conexion)
+            Return _lst_usuarioAutorizado
+        End Get
+        Set(value As List(Of usuario_autorizado))
+            _lst_usuarioAutorizado = value
+        End Set
+    End Property
+
+    Private _lst_autorizacion As List(Of autorizacion)
+    Public Property lst_autorizacion As List(Of autorizacion)
+        Get
+            If _lst_autorizacion Is Nothing Then _lst_autorizacion = autorizacion.FillList(Conexion)
+            Return _lst_autorizacion
+        End Get
+        Set(value As List(Of autorizacion))
+            _lst_autorizacion = value
+        End Set
+    End Property
+
+    ''' <summary>The users of the session's branch.</summary>
+    Public ReadOnly Property lst_UsuariosSucursal As List(Of usuario)
+        Get
+            Dim idSucursal = ClsVariablesSesion.Instancia.Sucursal.id
+            Return lst_Usuario.FindAll(Function(u) lst_Usuario_Sucursal.Exists(Function(us) us.usuario_id = u.id AndAlso us.sucursal_id = idSucursal))
+        End Get
+    End Property
+#End Region
+
 End Class

@@ -53,4 +53,15 @@ Public Class usuario : Inherits EntidadBase
         End Set
     End Property
 
+    Private _lst_usuarioAutorizado As List(Of usuario_autorizado)
+    Public Property lst_usuarioAutorizado As List(Of usuario_autorizado)
+        Get
+            If _lst_usuarioAutorizado Is Nothing Then _lst_usuarioAutorizado = usuario_autorizado.FillListByUsuario(id, Conexion)
+            Return _lst_usuarioAutorizado
+        End Get
+        Set(value As List(Of usuario_autorizado))
+            _lst_usuarioAutorizado = value
+        End Set
+    End Property
+
 End Class

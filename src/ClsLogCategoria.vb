@@ -40,7 +40,7 @@ Public Class ClsLogCategoria
             trvArbol.Nodes.Clear()
         End If
 
-        For Each logCategoria In (From cat As log_categoria In lstLogCat
+        For Each logCategoria As log_categoria In (From cat As log_categoria In lstLogCat
                                   Where
                                     (mostrarInactivos OrElse cat.baja = mostrarInactivos) AndAlso
                                     cat.log_categoria_padre_id = padreId

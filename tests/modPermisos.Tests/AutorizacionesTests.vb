@@ -1,0 +1,35 @@
+Public Class AutorizacionesTests
+
+    Public Sub New()
+        Sesion.Conectar()
+    End Sub
+
+    <Fact>
+    Public Sub ClsAutorizaciones_OtorgarYQuitarQuedanGuardados()
+        Dim cls As New ClsAutorizaciones
+        cls.CargarAutorizaciones("CERRAR CAJA")
+        cls.Autorizacion = cls.lstAutorizacion.Single
+        cls.UsuarioAutorizado = Nothing
+        With cls.UsuarioAutorizado
+            .Usuario = ClsEnumerados.Instancia.lst_Usuario.Find(Function(u) u.id = 5)
+            .Autorizacion = cls.Autorizacion
+            .EstadoFila = "N"c
+        End With
+        cls.IniciarTrn()
+        cls.PersistirUsuarioAutorizado()
+        cls.gettrn.Commit()
+        Const sql = "SELECT COUNT(*) FROM usuario_autorizado WHERE usuario_id = 5 AND autorizado_id = 4 AND vencimiento = '1900-01-01'"
+        Assert.Equal(1L, CLng(Consultar(sql)))
+
+        cls.CargarAutorizaciones(Nothing)
+        cls.Autorizacion = cls.lstAutorizacion.Find(Function(a) a.nombre = "CERRAR CAJA")
+        cls.UsuarioAutorizado = cls.Autorizacion.lst_UsuarioAutorizado.Find(Function(x) x.usuario_id = 5)
+        Assert.Equal("Permanente", cls.UsuarioAutorizado.v_vencimiento)
+        cls.UsuarioAutorizado.EstadoFila = "D"c
+        cls.IniciarTrn()
+        cls.PersistirUsuarioAutorizado()
+        cls.gettrn.Commit()
+        Assert.Equal(0L, CLng(Consultar(sql)))
+    End Sub
+
+End Class
