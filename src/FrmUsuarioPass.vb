@@ -29,7 +29,7 @@ Public Class FrmUsuarioPass
         With cbxUsuario
             .ValueMember = "id"
             .DisplayMember = "AyN"
-            .DataSource = From x In Me.lstUsuarios Order By x.ApeyNom
+            .DataSource = (From x In Me.lstUsuarios Order By x.ApeyNom).ToList
         End With
 
         txtContrasena.Select()
