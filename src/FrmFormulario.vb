@@ -52,7 +52,6 @@ Public Class FrmFormulario
         ' besides the designer columns mapped by DataPropertyName.
         dgvArgumentos.AutoGenerateColumns = False
         dgvFormularios.AutoGenerateColumns = False
-        dgvFormularios.DataSource = bgsFormularios
 
         With cbxGrupo
             .ValueMember = "id"
@@ -73,6 +72,7 @@ Public Class FrmFormulario
         End If
 
         bgsFormularios.DataSource = cls.GetFormularios
+        dgvFormularios.DataSource = bgsFormularios
         Habilitar(False)
         PintarFormularios()
     End Sub
@@ -347,6 +347,8 @@ Public Class FrmFormulario
 
     Private Sub btnCancelar_Click(sender As Object, e As EventArgs) Handles btnCancelar.Click
         cls.Formulario = Nothing
+        ' Under Mono a position past the end of the new, shorter list throws on rebinding.
+        bgsFormularios.Position = 0
         bgsFormularios.DataSource = cls.GetFormularios
         bgsFormularios.ResetBindings(False)
 
