@@ -13,7 +13,7 @@ Public Class FrmCambiarRolSucursal
         ClsEstilo.AplicarEstilo(Me, ClsVariablesSesion.Instancia)
 
         ' Only active users are listed, sorted by ApeyNom, both here and in the search filter.
-        bgsUsuario.DataSource = ClsEnumerados.Instancia.lst_Usuario.Where(Function(user) user.activo).OrderBy(Function(u) u.ApeyNom)
+        bgsUsuario.DataSource = ClsEnumerados.Instancia.lst_Usuario.Where(Function(user) user.activo).OrderBy(Function(u) u.ApeyNom).ToList
         dgvUsuario.DataSource = bgsUsuario
 
         CheckedListBoxSucursal.DisplayMember = "nombre"

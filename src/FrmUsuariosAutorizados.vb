@@ -177,9 +177,10 @@ Public Class FrmUsuariosAutorizados
     End Sub
 
     ''' <summary>
-    ''' Reads dgvAutorizaciones.CurrentRow, so a row must be current before this runs.
+    ''' Reads dgvAutorizaciones.CurrentRow; does nothing before Load has bound the grid.
     ''' </summary>
     Private Sub AutorizacionSeleccionada()
+        If dgvAutorizaciones.CurrentRow Is Nothing Then Exit Sub
         Cls.Autorizacion = dgvAutorizaciones.CurrentRow.DataBoundItem
         gbxAutorizacion.Text = "Usuario Autorizados para: " + Cls.Autorizacion.nombre
 

@@ -32,4 +32,13 @@ Public Class AutorizacionesTests
         Assert.Equal(0L, CLng(Consultar(sql)))
     End Sub
 
+    <Fact>
+    Public Sub FrmUsuariosAutorizados_AbiertoParaUnUsuarioSoloOfreceEseUsuario()
+        Using f As New FrmUsuariosAutorizados(ClsEnumerados.Instancia.lst_Usuario.Find(Function(u) u.id = 2))
+            f.Show()
+            Assert.Equal(2, CType(f.Controls.Find("cbxUsuarios", True).Single, ComboBox).SelectedValue)
+            Assert.Equal(1, CType(f.Controls.Find("cbxUsuarios", True).Single, ComboBox).Items.Count)
+        End Using
+    End Sub
+
 End Class
