@@ -113,7 +113,7 @@ Public MustInherit Class EntidadBase
         Return Convert.ChangeType(v, tipo)
     End Function
 
-    ''' <summary>The value as it goes into a parameter: Nothing text as "", an empty date as NULL.</summary>
+    ''' <summary>The value as it goes into a parameter: an empty date as NULL.</summary>
     Private Shared Function Valor(v As Object) As Object
         If v Is Nothing Then Return DBNull.Value
         If TypeOf v Is [Enum] Then Return Convert.ToInt32(v)
@@ -150,7 +150,8 @@ Public MustInherit Class EntidadBase
         ' A transaction already committed or rolled back no longer has a connection.
         If trn IsNot Nothing AndAlso trn.Connection IsNot Nothing Then cmd.Transaction = trn
         For Each p In cols
-            cmd.Parameters.AddWithValue("@" & p.Name, Valor(p.GetValue(Me)))
+            Dim v = p.GetValue(Me)
+            cmd.Parameters.AddWithValue("@" & p.Name, If(v Is Nothing AndAlso p.PropertyType Is GetType(String), "", Valor(v)))
         Next
         cmd.Parameters.AddWithValue("@id", id)
         Return cmd
