@@ -83,7 +83,7 @@ Public Class Form1
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles btnPermisos.Click
-        Dim NewFrm As New FrmPermisos
+        Dim NewFrm As New FrmCambiarRolSucursal
         NewFrm.Show()
     End Sub
 
@@ -140,6 +140,8 @@ Public Class Form1
     End Sub
 
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
+        Dim NewFrm As New frmUsuarioRolForm(ClsVariablesSesion.Instancia)
+        NewFrm.Show()
     End Sub
 
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click

@@ -34,12 +34,12 @@ Public Class FrmRoles
             chkEsWeb.Visible = True
         End If
         
-        dgvRol.DataSource = bgsRol
         If 1 = parametro.GetValor("USA AUTOGESTION WEB", 0, "") Then
             dgvRol.Columns(esWebCol.Index).Visible = True
         End If
 
         BuscarRoles()
+        dgvRol.DataSource = bgsRol
 
         Call Habilitar(False)
 
@@ -93,6 +93,8 @@ Public Class FrmRoles
         End If
     End Sub
     Private Sub BuscarRoles()
+        ' Under Mono the grid fails when a shorter list arrives while a later row is current.
+        bgsRol.Position = 0
         If 1 = parametro.GetValor("USA AUTOGESTION WEB", 0, "") Then
             ' With web self-service on, all roles are listed. The filter covers name plus
             ' permissions, so typing a permission finds the roles granting it.

@@ -34,6 +34,8 @@ Public Class frmUsuarioRolForm
     End Sub
 
     Public Sub cargarUsuario()
+        ' Under Mono a grid fails when a shorter list arrives while a later row is current.
+        bgsUsuario.Position = 0
         bgsUsuario.DataSource = ClsEnumerados.Instancia.lst_Usuario.Where(Function(u) u.ApeyNom.ContienePalabras(tbxBuscarUsuario.Text)).OrderBy(Function(u) u.ApeyNom).ToList
         dgvUsuario.DataSource = bgsUsuario
     End Sub
@@ -45,10 +47,12 @@ Public Class frmUsuarioRolForm
             cls.Usuario = dgvUsuario.CurrentRow.DataBoundItem
             ' Only active authorizations are listed, projected to the authorization itself so the
             ' grid's "nombre" column binds to it.
+            bgsAutorizacion.Position = 0
             bgsAutorizacion.DataSource = cls.Usuario.lst_usuarioAutorizado.Where(Function(au) au.Autorizacion.activo).OrderBy(Function(au) au.Autorizacion.nombre).Select(Function(au) au.Autorizacion).ToList
             dgvAutorizacion.DataSource = bgsAutorizacion
             bgsAutorizacion.ResetBindings(False)
 
+            bgsRol.Position = 0
             bgsRol.DataSource = DirectCast(dgvUsuario.CurrentRow.DataBoundItem, usuario).lst_UsuarioRol.Select(Function(ur) ur.Rol).OrderBy(Function(Rol) Rol.nombre).ToList
             dgvRol.DataSource = bgsRol
             bgsRol.ResetBindings(False)
@@ -79,6 +83,7 @@ Public Class frmUsuarioRolForm
     Private Sub cargarForm()
         If dgvRol.SelectedRows.Count > 0 Then
             ' Filtered and sorted on v_GrupoYFormulario, the same property the form column shows.
+            bgsForm.Position = 0
             bgsForm.DataSource = lstFormulario.Where(Function(f) f.v_GrupoYFormulario.ContienePalabras(tbxBuscarForm.Text)).OrderBy(Function(f) f.v_GrupoYFormulario).ToList
             dgvForm.DataSource = bgsForm
             bgsForm.ResetBindings(False)
@@ -104,13 +109,14 @@ Public Class frmUsuarioRolForm
     Private Sub AdminsitrarRolesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AdminsitrarRolesToolStripMenuItem.Click
         If dgvUsuario.RowCount > 0 Then
             cls.Usuario = dgvUsuario.CurrentRow.DataBoundItem
-            Dim Adm As New FrmPermisos(cls.Usuario, "ERP")
+            Dim Adm As New FrmCambiarRolSucursal(cls.Usuario, "ERP")
             Adm.ShowDialog()
             ' ShowDialog blocks until the dialog closes, so the cached lists are cleared only
             ' after its changes are made.
             ClsEnumerados.Instancia.Usuario_Roles = Nothing
             cls.Usuario.lst_UsuarioRol = Nothing
 
+            bgsRol.Position = 0
             bgsRol.DataSource = DirectCast(dgvUsuario.CurrentRow.DataBoundItem, usuario).lst_UsuarioRol.Select(Function(ur) ur.Rol).OrderBy(Function(Rol) Rol.nombre).ToList
             dgvRol.DataSource = bgsRol
             bgsRol.ResetBindings(False)
