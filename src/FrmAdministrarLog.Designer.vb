@@ -1,5 +1,21 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class FrmAdministrarLog
     Inherits System.Windows.Forms.Form
+
+    'Form reemplaza a Dispose para limpiar la lista de componentes.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Requerido por el Diseñador de Windows Forms
+    Private components As System.ComponentModel.IContainer
 
     'NOTA: el Diseñador de Windows Forms necesita el siguiente procedimiento
     'Se puede modificar usando el Diseñador de Windows Forms.  
@@ -1088,4 +1104,109 @@ Partial Class FrmAdministrarLog
 
     End Sub
 
+    Friend WithEvents spcTodo As SplitContainer
+    Friend WithEvents gbxBuscar As GroupBox
+    Friend WithEvents spcContenido As SplitContainer
+    Friend WithEvents dgvResumen As DataGridView
+    Friend WithEvents dgvDetalle As DataGridView
+    Friend WithEvents btnResSupervisar As ToolStripMenuItem
+    Friend WithEvents cmsResumen As ContextMenuStrip
+    Friend WithEvents btnResAuditar As ToolStripMenuItem
+    Friend WithEvents cmsDetalle As ContextMenuStrip
+    Friend WithEvents btnDetSupervisar As ToolStripMenuItem
+    Friend WithEvents btnDetAuditar As ToolStripMenuItem
+    Friend WithEvents btnDetModificar As ToolStripMenuItem
+    Friend WithEvents btnBuscar As Button
+    Friend WithEvents lblHasta As Label
+    Friend WithEvents lblDesde As Label
+    Friend WithEvents lblResCant As Label
+    Friend WithEvents lblResTitulo As Label
+    Friend WithEvents lblDetCant As Label
+    Friend WithEvents lblDetTitulo As Label
+    Friend WithEvents dtpBusHasta As DateTimePicker
+    Friend WithEvents dtpBusDesde As DateTimePicker
+    Friend WithEvents cbxBusUsuario As Telerik.WinControls.UI.RadDropDownList
+    Friend WithEvents lklBusCategoria As LinkLabel
+    Friend WithEvents lblBusCategorias As Label
+    Friend WithEvents tlpResTotales As TableLayoutPanel
+    Friend WithEvents tlpDetTotales As TableLayoutPanel
+    Friend WithEvents lblResPuntosCotiz As Label
+    Friend WithEvents lblResTitPuntosCotiz As Label
+    Friend WithEvents lblResPuntos As Label
+    Friend WithEvents lblResTitPuntos As Label
+    Friend WithEvents lblResTitCant As Label
+    Friend WithEvents lblDetPuntosCotiz As Label
+    Friend WithEvents lblDetTitPuntosCotiz As Label
+    Friend WithEvents lblDetPuntos As Label
+    Friend WithEvents lblDetTitPuntos As Label
+    Friend WithEvents lblDetTitCant As Label
+    Friend WithEvents cbxBusTipoFecha As ComboBox
+    Friend WithEvents ToolTip1 As ToolTip
+    Friend WithEvents cbxBusAuditado As ComboBox
+    Friend WithEvents cbxBusSupervisado As ComboBox
+    Friend WithEvents Label1 As Label
+    Friend WithEvents cbxBusTipoUsuario As ComboBox
+    Friend WithEvents txtBusDetalle As TextBox
+    Friend WithEvents grfBuscadorDet As modTesoreria.GridFinder
+    Friend WithEvents erpError As ErrorProvider
+    Friend WithEvents erpInfo As ErrorProvider
+    Friend WithEvents erpWarning As ErrorProvider
+    Friend WithEvents cbxBusUsuarioActivo As ComboBox
+    Friend WithEvents tmrDet As System.Windows.Forms.Timer
+    Friend WithEvents btnResNotificarse As ToolStripMenuItem
+    Friend WithEvents btnDetNotificarse As ToolStripMenuItem
+    Friend WithEvents colResLstLog As DataGridViewTextBoxColumn
+    Friend WithEvents colResSupervisado As DataGridViewImageColumn
+    Friend WithEvents colResAuditado As DataGridViewImageColumn
+    Friend WithEvents colResNotUsuario As DataGridViewImageColumn
+    Friend WithEvents colResNotCoordinador As DataGridViewImageColumn
+    Friend WithEvents colResUsuario As DataGridViewTextBoxColumn
+    Friend WithEvents colResCant As DataGridViewTextBoxColumn
+    Friend WithEvents colResCategoria As DataGridViewTextBoxColumn
+    Friend WithEvents colResPuntos As DataGridViewTextBoxColumn
+    Friend WithEvents colResPuntosCotizados As DataGridViewTextBoxColumn
+    Friend WithEvents btnResNotificarseCoordinador As ToolStripMenuItem
+    Friend WithEvents btnDetNotificarseCoordinador As ToolStripMenuItem
+    Friend WithEvents lblNotificadoCoordinador As Label
+    Friend WithEvents lblNotificadoUsuario As Label
+    Friend WithEvents cbxNotificadoCoordinador As ComboBox
+    Friend WithEvents cbxNotificadoUsuario As ComboBox
+    Friend WithEvents lblUsuario As Label
+    Friend WithEvents btnExcel As Button
+    ''' <summary>
+    ''' This grid has its own column set, and every review state in it is a text column. Columns
+    ''' added to the visible grids do not appear here unless added here too.
+    ''' </summary>
+    Friend WithEvents dgvExcel As DataGridView
+    Friend WithEvents ColUsuario As DataGridViewTextBoxColumn
+    Friend WithEvents colCategoria As DataGridViewTextBoxColumn
+    Friend WithEvents colFecha As DataGridViewTextBoxColumn
+    Friend WithEvents ColDetalle As DataGridViewTextBoxColumn
+    Friend WithEvents ColPunto As DataGridViewTextBoxColumn
+    Friend WithEvents colPuntosCotizados As DataGridViewTextBoxColumn
+    Friend WithEvents ColSupervisado As DataGridViewTextBoxColumn
+    Friend WithEvents colAuditado As DataGridViewTextBoxColumn
+    Friend WithEvents colNotUsuario As DataGridViewTextBoxColumn
+    Friend WithEvents colNotifCoordinador As DataGridViewTextBoxColumn
+    Friend WithEvents colUsuarioCManual As DataGridViewTextBoxColumn
+    ''' <summary>
+    ''' The detail grid holds each review state twice: once as an image column and once as a text
+    ''' column further right.
+    ''' </summary>
+    Friend WithEvents colDetSup As DataGridViewImageColumn
+    Friend WithEvents colDetAudit As DataGridViewImageColumn
+    Friend WithEvents colDetNotificaUsuario As DataGridViewImageColumn
+    Friend WithEvents ColDetNotificaCoordinador As DataGridViewImageColumn
+    Friend WithEvents colDetUsuario As DataGridViewTextBoxColumn
+    Friend WithEvents colDetCategoria As DataGridViewTextBoxColumn
+    Friend WithEvents colDetFecha As DataGridViewTextBoxColumn
+    Friend WithEvents colDetLog As DataGridViewTextBoxColumn
+    Friend WithEvents colDetPuntos As DataGridViewTextBoxColumn
+    Friend WithEvents colDetPuntosCotizados As DataGridViewTextBoxColumn
+    Friend WithEvents colDetSupervisado As DataGridViewTextBoxColumn
+    Friend WithEvents colDetAuditado As DataGridViewTextBoxColumn
+    Friend WithEvents colNotificadoUsuario As DataGridViewTextBoxColumn
+    Friend WithEvents colNotificadoCoordinador As DataGridViewTextBoxColumn
+    Friend WithEvents ColUsuarioCargaManual As DataGridViewTextBoxColumn
+    Friend WithEvents colFrmOrigen As DataGridViewTextBoxColumn
 End Class
