@@ -41,7 +41,6 @@ Public Class FrmParametro
         End If
 
         dgvParametros.AutoGenerateColumns = False
-        dgvParametros.DataSource = bdsParametro
         With Me.cbxSucursal
             .ValueMember = "id"
             .DisplayMember = "v_EmpresaSucursal"
@@ -67,6 +66,9 @@ Public Class FrmParametro
         lblGrupo.Visible = ClsVariablesSesion.Instancia.Usuario.superusuario
         Me.MostrarGrupos()
         Me.Filtrar()
+        ' Bound after the list is loaded: Mono's grid matches its columns to the properties only
+        ' when DataSource is set.
+        dgvParametros.DataSource = bdsParametro
         Me.Habilitar(False)
         Me.txtBuscar.Select()
         If ClsVariablesSesion.Instancia.Usuario.superusuario Then
