@@ -87,6 +87,18 @@ Public Class ClsVariablesSesion
         End Set
     End Property
 
+    Private _CajaOperacion As caja_operacion
+    ''' <summary>The session's cash-register operation; id 0 when none is open.</summary>
+    Public Property CajaOperacion As caja_operacion
+        Get
+            If _CajaOperacion Is Nothing Then _CajaOperacion = New caja_operacion
+            Return _CajaOperacion
+        End Get
+        Set(value As caja_operacion)
+            _CajaOperacion = value
+        End Set
+    End Property
+
     ''' <summary>The server's date and time.</summary>
     Public ReadOnly Property FechaHora As Date
         Get

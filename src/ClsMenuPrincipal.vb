@@ -15,7 +15,14 @@ Public Class ClsMenuPrincipal : Inherits ClsMain
     ''' </summary>
     Dim iTIME_INTERVAL As Integer = 60000 * parametro.GetValor("BUSCAR ACTUALIZACIONES CADA", 10, "Busca las actualizaciones del sistema cada")
     Dim oTimer As Threading.Timer
-    Dim tDelegate As New TimerCallback(AddressOf VerificarActualizacion)
+    ' Under Mono, System.Deployment has no ClickOnce types, so VerificarActualizacion fails to load
+    ' (TypeLoadException) before its own Try runs; uncaught on the timer thread it ends the program.
+    Dim tDelegate As New TimerCallback(Sub(estado)
+                                           Try
+                                               VerificarActualizacion()
+                                           Catch ex As TypeLoadException
+                                           End Try
+                                       End Sub)
     Private Trd As Thread
 
     Public Property Sesion As usuario_sesion

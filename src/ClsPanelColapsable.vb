@@ -840,7 +840,8 @@ Public MustInherit Class ClsPanelColapsable
             ' Places the picker 5 pixels above the box, on the row of the section title.
             .Top = Me.txtTicketProf.Top - .Height - 5
             .Value = ClsVariablesSesion.Instancia.FechaHoy
-            pnlAccesoRapido.Controls.Add(lbl)
+            ' In front of the section title it overlaps (Mono keeps it behind the title otherwise).
+            .BringToFront()
         End With
     End Sub
     Private Sub txtRecibo_KeyPress(sender As Object, e As KeyPressEventArgs)
