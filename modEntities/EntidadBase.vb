@@ -40,6 +40,16 @@ Public MustInherit Class EntidadBase
         End Set
     End Property
 
+    ''' <summary>Adicional as text: the adicionales column of the tables that have one.</summary>
+    Public Property adicionales As String
+        Get
+            Return Adicional.ToString
+        End Get
+        Set(value As String)
+            Adicional = New adicional(value)
+        End Set
+    End Property
+
     Public Sub setAdicional(clave As String, valor As Object)
         Adicional.setAdicional(clave, valor)
     End Sub

@@ -23,15 +23,6 @@ Public Class log : Inherits EntidadBase
     Public Property usuario_carga_manual_id As Integer
     Public Property frm_origen As String = ""
 
-    Public Property adicionales As String
-        Get
-            Return Adicional.ToString
-        End Get
-        Set(value As String)
-            Adicional = New adicional(value)
-        End Set
-    End Property
-
     ''' <summary>Description of the category, resolved to log_categoria_id at Insert.</summary>
     Private categoriaDescripcion As String
 

@@ -11,15 +11,6 @@ Public Class parametro : Inherits EntidadBase
     Public Property acceso As ClsEnumerados.Acceso = ClsEnumerados.Acceso.Total
     Public Property aplicable As String = ""
 
-    Public Property adicionales As String
-        Get
-            Return Adicional.ToString
-        End Get
-        Set(value As String)
-            Adicional = New adicional(value)
-        End Set
-    End Property
-
     Public Shared Function FillList(conn As MySqlConnection) As List(Of parametro)
         Return Listar(Of parametro)(conn, "")
     End Function

@@ -3,15 +3,6 @@ Public Class rol : Inherits EntidadBase
 
     Public Property nombre As String
 
-    Public Property adicionales As String
-        Get
-            Return Adicional.ToString
-        End Get
-        Set(value As String)
-            Adicional = New adicional(value)
-        End Set
-    End Property
-
     Public Sub FillByrol(idRol As Integer, conn As MySqlConnection)
         Llenar(idRol, conn)
     End Sub

@@ -3,15 +3,6 @@ Public Class rubro : Inherits EntidadBase
 
     Public Property nombre As String
 
-    Public Property adicionales As String
-        Get
-            Return Adicional.ToString
-        End Get
-        Set(value As String)
-            Adicional = New adicional(value)
-        End Set
-    End Property
-
     Public Shared Function FillList(conn As MySqlConnection) As List(Of rubro)
         Return Listar(Of rubro)(conn, "")
     End Function

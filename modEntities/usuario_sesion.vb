@@ -6,13 +6,4 @@ Public Class usuario_sesion : Inherits EntidadBase
     Public Property ingreso As Date
     Public Property egreso As Date
 
-    Public Property adicionales As String
-        Get
-            Return Adicional.ToString
-        End Get
-        Set(value As String)
-            Adicional = New adicional(value)
-        End Set
-    End Property
-
 End Class
