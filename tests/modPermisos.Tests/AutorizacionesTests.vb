@@ -41,4 +41,24 @@ Public Class AutorizacionesTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub FrmTransferirAutorizaciones_PrestaUnaPropiaYRechazaLaQueElUsuarioYaTiene()
+        Dim f As New FrmTransferirAutorizaciones
+        f.Show()
+        Dim elegir = Sub(nombre As String, usuarioId As Integer)
+                         f.dgvAutorizaciones.CurrentCell = f.dgvAutorizaciones.Rows.Cast(Of DataGridViewRow).First(Function(r) r.DataBoundItem.nombre = nombre).Cells(0)
+                         f.cbxUsuario.SelectedValue = usuarioId
+                         f.btnAgregar.PerformClick()
+                     End Sub
+        elegir("MODIFICAR PRECIOS", 2)
+        Assert.Equal("El usuario ya posee esta autorización.", f.ErrorProvider1.GetError(f.btnAgregar))
+        elegir("ELIMINAR PARAMETRO", 2)
+        Assert.Equal(1, f.dgvTraspasos.Rows.Count)
+        Using m As New Mensajes(DialogResult.Yes)
+            f.btnConfirmar.PerformClick()
+        End Using
+        Assert.True(f.IsDisposed)
+        Assert.Equal(1L, Consultar("SELECT COUNT(*) FROM usuario_autorizado WHERE usuario_id = 2 AND autorizado_id = 1 AND usuario_autoriza_id = 1 AND vencimiento > inicio"))
+    End Sub
+
 End Class

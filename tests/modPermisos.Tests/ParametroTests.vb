@@ -24,3 +24,40 @@ Public Class ParametroTests
     End Sub
 
 End Class
+
+Public Class FrmParametroTests
+
+    Public Sub New()
+        Sesion.Conectar()
+    End Sub
+
+    <Fact>
+    Public Sub FrmParametro_CreaRechazaElNombreRepetidoYEliminaConAutorizacion()
+        Dim f As New FrmParametro("MARCACION | REPORTES")
+        f.Show()
+        Try
+            f.btnNuevo.PerformClick()
+            f.txtNombre.Text = "PRUEBA PANTALLA"
+            f.txtValor.Text = "3"
+            f.btnGuardar.PerformClick()
+            Assert.Equal("MARCACION | REPORTES", Consultar("SELECT aplicable FROM parametro WHERE nombre = @p0 AND valor = '3'", "PRUEBA PANTALLA"))
+
+            f.btnNuevo.PerformClick()
+            f.txtNombre.Text = "PRUEBA PANTALLA"
+            f.btnGuardar.PerformClick()
+            Assert.Equal("Ya existe un parámetro con este nombre. Intente con otro.", f.ErrorProvider1.GetError(f.txtNombre))
+            Assert.Equal(1L, Consultar("SELECT COUNT(*) FROM parametro WHERE nombre = @p0", "PRUEBA PANTALLA"))
+            f.btnCancelar.PerformClick()
+
+            f.dgvParametros.CurrentCell = f.dgvParametros.Rows.Cast(Of DataGridViewRow).First(Function(r) r.DataBoundItem.nombre = "PRUEBA PANTALLA").Cells(0)
+            Assert.True(f.btnEliminar.Enabled)
+            Using m As New Mensajes(DialogResult.Yes)
+                f.btnEliminar.PerformClick()
+            End Using
+            Assert.Equal(0L, Consultar("SELECT COUNT(*) FROM parametro WHERE nombre = @p0", "PRUEBA PANTALLA"))
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+End Class

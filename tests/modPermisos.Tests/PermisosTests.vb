@@ -28,4 +28,23 @@ Public Class PermisosTests
         Assert.Equal({"FrmParametro", "FrmTransferirAutorizaciones"}, ClsPermisos.Instancia.FormulariosPermitidos(ses).OrderBy(Function(n) n).ToArray)
     End Sub
 
+    <Fact>
+    Public Sub EstaAutorizadoPara_SinAutorizacionLaConfirmaOtroAutorizadoConSuClave()
+        Dim claves As New Queue(Of String)({"errada", "ADMIN"})
+        Dim ocupado = False
+        Using m As New Mensajes(DialogResult.OK), tmr As New Timer With {.Interval = 150, .Enabled = True}
+            AddHandler tmr.Tick, Sub()
+                                     Dim dlg = Application.OpenForms.OfType(Of FrmUsuarioPass).FirstOrDefault
+                                     If ocupado OrElse dlg Is Nothing OrElse claves.Count = 0 Then Exit Sub
+                                     ocupado = True
+                                     dlg.cbxUsuario.SelectedValue = 1
+                                     dlg.txtContrasena.Text = claves.Dequeue
+                                     dlg.btnAceptar.PerformClick()
+                                     ocupado = False
+                                 End Sub
+            Assert.True(ClsPermisos.EstaAutorizadoPara(Usuario(3), "ELIMINAR PARAMETRO", True, "", ""))
+            Assert.Equal({"Contraseña incorrecta, intente nuevamente"}, m.Textos)
+        End Using
+    End Sub
+
 End Class
