@@ -26,6 +26,8 @@ Public Class FrmCambiarRolSucursal
     Private Sub txtUsuarios_TextChanged(sender As Object, e As EventArgs) Handles txtUsuarios.TextChanged
         ' Any non-empty text, including spaces, goes through ContienePalabras, which matches
         ' against the login and the full name together.
+        ' Back to the first row first: Mono's grid fails on a shorter list with a later row current.
+        bgsUsuario.Position = 0
         If txtUsuarios.Text.Length > 0 Then
 
             bgsUsuario.DataSource = ClsEnumerados.Instancia.lst_Usuario.Where(Function(u) ContienePalabras(u.usuario & " " & u.ApeyNom, txtUsuarios.Text) And u.activo).OrderBy(Function(u) u.ApeyNom).ToList

@@ -151,6 +151,8 @@ Public Class FrmParametro
     End Sub
 
     Private Sub Filtrar()
+        ' Back to the first row first: Mono's grid fails on a shorter list with a later row current.
+        bdsParametro.Position = 0
         bdsParametro.DataSource = modEntities.ClsEnumerados.Instancia.lst_Parametros.
             Where(Function(p) ClsVariablesSesion.Instancia.Usuario.acceso <= p.acceso _
                              And (lstFiltroAplicable.Count = 0 OrElse lstFiltroAplicable.Exists(AddressOf p.AplicableA)) _

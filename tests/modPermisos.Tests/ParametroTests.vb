@@ -32,10 +32,15 @@ Public Class FrmParametroTests
     End Sub
 
     <Fact>
-    Public Sub FrmParametro_CreaRechazaElNombreRepetidoYEliminaConAutorizacion()
+    Public Sub FrmParametro_BuscaCreaRechazaElNombreRepetidoYEliminaConAutorizacion()
         Dim f As New FrmParametro("MARCACION | REPORTES")
         f.Show()
         Try
+            f.dgvParametros.CurrentCell = f.dgvParametros.Rows(f.dgvParametros.Rows.Count - 1).Cells(0)
+            f.txtBuscar.Text = "tolerancia marcacion"
+            Assert.Equal(2, f.dgvParametros.Rows.Count)
+            f.txtBuscar.Text = ""
+
             f.btnNuevo.PerformClick()
             f.txtNombre.Text = "PRUEBA PANTALLA"
             f.txtValor.Text = "3"

@@ -1,0 +1,30 @@
+Public Class FrmCambiarRolSucursalTests
+
+    Public Sub New()
+        Sesion.Conectar()
+    End Sub
+
+    <Fact>
+    Public Sub Guardar_AgregaElRolMarcadoConservaLosQueTeniaYDejaElLog()
+        Dim f As New FrmCambiarRolSucursal
+        f.Show()
+        Try
+            f.dgvUsuario.CurrentCell = f.dgvUsuario.Rows(f.dgvUsuario.Rows.Count - 1).Cells(0)
+            f.txtUsuarios.Text = "mgomez"
+            Assert.Equal(1, f.dgvUsuario.Rows.Count)
+
+            f.FormulariosDelRolSucursalToolStripMenuItem.PerformClick()
+            Dim i = f.CheckedListBoxRol.Items.Cast(Of rol).ToList.FindIndex(Function(r) r.nombre = "GERENCIA")
+            f.CheckedListBoxRol.SetItemChecked(i, True)
+            Using m As New Mensajes(DialogResult.Yes)
+                f.btnGuardar.PerformClick()
+            End Using
+            Assert.Equal("2,3,4", Consultar("SELECT GROUP_CONCAT(rol_id ORDER BY rol_id) FROM usuario_rol WHERE usuario_id = 3"))
+            Assert.Equal(1L, Consultar("SELECT COUNT(*) FROM log l JOIN log_categoria c ON c.id = l.log_categoria_id WHERE c.descripcion = 'CAMBIO DE ROL Y SUCURSAL' AND l.clave = '3' AND l.log LIKE '%GERENCIA%'"))
+        Finally
+            f.Close()
+            Consultar("DELETE FROM usuario_rol WHERE usuario_id = 3 AND rol_id = 4")
+        End Try
+    End Sub
+
+End Class
