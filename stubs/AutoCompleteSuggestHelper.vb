@@ -2,7 +2,6 @@
 ' user types in the owner RadDropDownList, a list under it shows the items that match the text
 ' (by SuggestMode, or by a subclass's DefaultFilter). Up/Down move in it; Enter or a click selects
 ' the item in the owner; Escape or leaving the box closes it.
-Imports System.Windows.Forms
 
 Namespace Telerik.WinControls.UI
 

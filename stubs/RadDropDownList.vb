@@ -3,7 +3,6 @@
 ' AutoCompleteMode other than None its text is editable, and DropDownListElement.AutoCompleteSuggest
 ' lists the matching items as the user types.
 Imports System.ComponentModel
-Imports System.Windows.Forms
 
 Namespace Telerik.WinControls.UI
 

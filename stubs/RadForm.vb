@@ -1,7 +1,6 @@
 ' Stand-in for Telerik's RadForm and its RootElement, written from this program's uses: a plain
 ' WinForms Form with ISupportInitialize and the two RootElement members the designers set.
 Imports System.ComponentModel
-Imports System.Windows.Forms
 
 Namespace Telerik.WinControls.UI
 
