@@ -1,4 +1,4 @@
-Option Compare Text
+﻿Option Compare Text
 Imports System.ComponentModel
 Imports modFunciones
 Imports modEntities
@@ -101,6 +101,7 @@ Public Class FrmParametro
             txtNombre.Text = ""
             txtValor.Text = ""
             txtDescripcion.Text = ""
+            txtAdicionales.Text = ""
             chkSucursal.Checked = False
             cbxAcceso.Text = ClsVariablesSesion.Instancia.Usuario.acceso.ToString
             txtGrupo.Text = vlstFiltroAplicable
@@ -162,8 +163,8 @@ Public Class FrmParametro
     End Sub
 
     Private Sub dgvParametros_SelectionChanged(sender As Object, e As EventArgs) Handles dgvParametros.SelectionChanged
-        If dgvParametros.CurrentRow IsNot Nothing Then
-            Me.Cls.Parametro = bdsParametro.Item(bdsParametro.Position)
+        If bdsParametro.Current IsNot Nothing Then
+            Me.Cls.Parametro = bdsParametro.Current
             Me.CargarPanel(False)
         Else
             Me.Cls.Parametro = Nothing

@@ -39,9 +39,13 @@ Public Class FrmParametroTests
             f.dgvParametros.CurrentCell = f.dgvParametros.Rows(f.dgvParametros.Rows.Count - 1).Cells(0)
             f.txtBuscar.Text = "tolerancia marcacion"
             Assert.Equal(2, f.dgvParametros.Rows.Count)
+            f.txtBuscar.Text = "zzzz"
+            Assert.Equal(0, f.dgvParametros.Rows.Count)
+            Assert.Equal("", f.txtNombre.Text)
             f.txtBuscar.Text = ""
 
             f.btnNuevo.PerformClick()
+            Assert.Equal("", f.txtAdicionales.Text)
             f.txtNombre.Text = "PRUEBA PANTALLA"
             f.txtValor.Text = "3"
             f.btnGuardar.PerformClick()
