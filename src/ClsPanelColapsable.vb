@@ -416,7 +416,7 @@ Public MustInherit Class ClsPanelColapsable
 
                 ' Strips this item's segment so the next sibling starts again from the parent
                 ' path.
-                strRuta = strRuta.Replace(nom, "")
+                strRuta = strRuta.Remove(strRuta.Length - nom.Length)
             End If
 
         Next

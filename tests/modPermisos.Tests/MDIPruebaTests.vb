@@ -59,6 +59,7 @@ Public Class MDIPruebaTests
         Try
             Dim panel As New ClsPanelBuscador
             panel.CrearPanelColapsable(mdi)
+            Assert.Contains("Seguridad -> Autorizaciones -> Usuarios autorizados", CType(Miembro(panel, "cbxBuscadorMenu").DataSource, List(Of ClsPanelColapsable.DatoItem)).Select(Function(d) d.Nombre))
 
             Assert.Equal({1, 2}, Buscar(panel, "txtNroOrden", "123").Select(Function(o) CType(o, orden).sucursal_id))
             Assert.Equal({"0002-00000078"}, Buscar(panel, "txtPresupuesto", "78").Select(Function(p) CType(p, presupuesto).nro_presupuesto))
