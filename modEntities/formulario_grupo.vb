@@ -2,7 +2,7 @@
 Public Class formulario_grupo : Inherits EntidadBase
 
     Public Property formulario_grupo_id As Integer
-    Public Property nombre As String
+    Public Property nombre As String = ""
     Public Property descripcion As String
     Public Property observacion As String
     Public Property tooltip As String

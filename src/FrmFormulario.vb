@@ -346,6 +346,9 @@ Public Class FrmFormulario
     End Sub
 
     Private Sub btnCancelar_Click(sender As Object, e As EventArgs) Handles btnCancelar.Click
+        ' The arguments were changed in place on the cached entry: they are read again from the
+        ' database.
+        cls.Formulario.lst_FormularioArgumento = Nothing
         cls.Formulario = Nothing
         ' Under Mono a position past the end of the new, shorter list throws on rebinding.
         bgsFormularios.Position = 0

@@ -59,6 +59,9 @@ Public Class FrmFormularioGrupo
                 txtNombre.Text = ""
                 txtObservacion.Text = ""
                 txtToolTip.Text = ""
+                nudOrden.Value = .orden
+                tieneImagen = False
+                pbxIcono.Image = My.Resources.add
                 lklFormularios.Enabled = False
             End If
         End With

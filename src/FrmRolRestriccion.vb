@@ -83,7 +83,8 @@ Public Class FrmRolRestriccion
                 Me.cbxRol.SelectedIndex = 0
             End If
 
-
+            ' Back to the first row first: Mono's grid fails on a shorter list with a later row current.
+            Me.BSRolRestriccionLinea.Position = 0
             Me.BSRolRestriccionLinea.DataSource = Me.Cls.RolRestriccion.lstRolRestriccionLinea
             Me.dgvRestriccionLinea.DataSource = BSRolRestriccionLinea
         End With
@@ -268,7 +269,9 @@ Public Class FrmRolRestriccion
     Private Sub btnCancelar_Click(sender As Object, e As EventArgs) Handles btnCancelar.Click
         Me.Habilitar(False)
         ' Clearing the current restriction and then replaying the selection handler reloads the
-        ' selected grid row and discards unsaved edits. If no row is selected, it stays Nothing.
+        ' selected grid row and discards unsaved edits, its lines read again from the database. If
+        ' no row is selected, it stays Nothing.
+        Me.Cls.RolRestriccion.lstRolRestriccionLinea = Nothing
         Me.Cls.RolRestriccion = Nothing
         Me.dgvRolRestriccion_SelectionChanged(Nothing, Nothing)
     End Sub

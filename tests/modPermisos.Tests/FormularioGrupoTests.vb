@@ -45,4 +45,45 @@ Public Class FormularioGrupoTests
         Assert.Equal({"1 - USUARIOS", "2 - AUTORIZACIONES", "3 - RESTRICCIONES", "4 - AUDITORIA"}, tv.Nodes(0).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
     End Sub
 
+    <Fact>
+    Public Sub FrmFormulario_CancelarDescartaLosArgumentosAgregados()
+        Dim f As New FrmFormulario
+        f.Show()
+        Try
+            Dim fila = Function() f.dgvFormularios.Rows.Cast(Of DataGridViewRow).First(Function(r) r.DataBoundItem.id = 9)
+            f.dgvFormularios.CurrentCell = fila().Cells(0)
+            f.btnModificar.PerformClick()
+            f.btnTrue.PerformClick()
+            Assert.Equal(1, f.dgvArgumentos.Rows.Count)
+            f.btnCancelar.PerformClick()
+            f.dgvFormularios.CurrentCell = fila().Cells(0)
+            Assert.Equal(0, f.dgvArgumentos.Rows.Count)
+            f.btnModificar.PerformClick()
+            f.btnGuardar.PerformClick()
+            Assert.Equal(0L, Contar("formulario_argumento", 9))
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub FrmFormularioGrupo_AgregarNoTomaElOrdenNiElIconoDelGrupoElegido()
+        Dim f As New FrmFormularioGrupo
+        f.Show()
+        Dim grupo = CType(f.trvGrupo.Nodes(0).Nodes(0).Tag, formulario_grupo)
+        grupo.icono = modFunciones.FuncUtiles.Image2Bytes(New Bitmap(16, 16))
+        Dim tieneImagen = GetType(FrmFormularioGrupo).GetField("tieneImagen", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Try
+            f.trvGrupo.SelectedNode = f.trvGrupo.Nodes(0).Nodes(0)
+            Assert.True(tieneImagen.GetValue(f))
+            f.btnAgregar.PerformClick()
+            Assert.Equal(0D, f.nudOrden.Value)
+            Assert.False(tieneImagen.GetValue(f))
+            Assert.Equal("", f.cbxPadres.Text)
+        Finally
+            grupo.icono = Nothing
+            f.Close()
+        End Try
+    End Sub
+
 End Class

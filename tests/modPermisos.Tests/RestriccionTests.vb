@@ -34,4 +34,32 @@ Public Class RestriccionTests
         Assert.False(ClsRestriccion.SeccionRestringida("FrmCambiarRolSucursal", "btnGuardar"))
     End Sub
 
+    <Fact>
+    Public Sub FrmRolRestriccion_CancelarDevuelveLaLineaQuitada()
+        Dim f As New FrmRolRestriccion
+        f.Show()
+        Try
+            Dim fila = f.dgvRolRestriccion.Rows.Cast(Of DataGridViewRow).First(Function(r) r.DataBoundItem.id = 1)
+            f.dgvRolRestriccion.CurrentCell = fila.Cells(0)
+            f.btnModificar.PerformClick()
+            f.dgvRestriccionLinea.CurrentCell = f.dgvRestriccionLinea.Rows(2).Cells(0)
+            Using m As New Mensajes(DialogResult.Yes)
+                f.QuitarToolStripMenuItem.PerformClick()
+            End Using
+            Assert.Equal(2, f.dgvRestriccionLinea.Rows.Count)
+            f.btnCancelar.PerformClick()
+            Assert.Equal(3, f.dgvRestriccionLinea.Rows.Count)
+            f.btnModificar.PerformClick()
+            f.btnGuardar.PerformClick()
+            Assert.Equal(3L, Consultar("SELECT COUNT(*) FROM rol_restriccion_linea WHERE rol_restriccion_id = 1"))
+
+            ' A restriction with fewer lines, while a later line is current.
+            f.dgvRestriccionLinea.CurrentCell = f.dgvRestriccionLinea.Rows(2).Cells(0)
+            f.dgvRolRestriccion.CurrentCell = f.dgvRolRestriccion.Rows.Cast(Of DataGridViewRow).First(Function(r) r.DataBoundItem.id = 3).Cells(0)
+            Assert.Equal(1, f.dgvRestriccionLinea.Rows.Count)
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
 End Class
