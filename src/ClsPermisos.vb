@@ -81,7 +81,7 @@ Public Class ClsPermisos : Inherits ClsMain
     End If
 
     Dim ahora = ClsVariablesSesion.Instancia.FechaHora
-    Dim autorizados = aut.lst_UsuarioAutorizado.FindAll(Function(ua) aut.activo AndAlso (ua.vencimiento = usuario_autorizado.Permanente OrElse (ua.inicio <= ahora AndAlso ua.vencimiento >= ahora)))
+    Dim autorizados = aut.lst_UsuarioAutorizado.FindAll(Function(ua) aut.activo AndAlso (ua.vencimiento = usuario_autorizado.Permanente OrElse (ua.inicio <= ahora AndAlso ua.vencimiento > ahora)))
     If autorizados.Exists(Function(ua) ua.usuario_id = usuario.id) Then Return True
     If Not pedirAutorizacion Then Return False
 

@@ -89,6 +89,9 @@ Public Class FrmCambiarRolSucursal
         For Each suc In lst_sucursal.Where(Function(x) lst_suc.Any(Function(s) s = x.id.ToString)).ToList
             ' Each box starts checked when the edited user already has that branch.
             Dim asignado As Boolean = cls.Usuario.lst_UsuarioSucursal.Any(Function(x) x.sucursal_id = suc.id)
+            ' The branches are the session's own objects: a mark left by another user is cleared,
+            ' and adding the item checked marks it "N" through ItemCheck.
+            suc.EstadoFila = " "c
             CheckedListBoxSucursal.Items.Add(suc, asignado)
         Next
 

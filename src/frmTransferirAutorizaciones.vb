@@ -94,7 +94,7 @@ Public Class FrmTransferirAutorizaciones
                               And (verTodas OrElse x.usuario_autoriza_id = ClsVariablesSesion.Instancia.Usuario.id) _
                               And x.Autorizacion.activo _
                               And x.vencimiento <> "1900-01-01 00:00:00" _
-                              And x.vencimiento >= ahora)
+                              And x.vencimiento > ahora)
         CargarAutorizaciones()
     End Sub
 
@@ -119,7 +119,7 @@ Public Class FrmTransferirAutorizaciones
     End Sub
 
     Private Sub dgvAutorizaciones_SelectionChanged(sender As Object, e As EventArgs) Handles dgvAutorizaciones.SelectionChanged
-        Me.ErrorProvider1.Dispose()
+        Me.ErrorProvider1.Clear()
         If Me.dgvAutorizaciones.CurrentRow IsNot Nothing Then
             Me.Cls.Autorizacion = CType(Me.dgvAutorizaciones.CurrentRow.DataBoundItem, autorizacion)
             Me.lblAutorizacion.Text = Me.Cls.Autorizacion.nombre
@@ -138,7 +138,7 @@ Public Class FrmTransferirAutorizaciones
     End Sub
 
     Private Sub cbxUsuario_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cbxUsuario.SelectedIndexChanged
-        Me.ErrorProvider1.Dispose()
+        Me.ErrorProvider1.Clear()
     End Sub
 
     Private Sub txtBuscarUsuario_TextChanged(sender As Object, e As EventArgs) Handles txtBuscarUsuario.TextChanged
@@ -168,7 +168,7 @@ Public Class FrmTransferirAutorizaciones
     End Sub
 
     Private Function TraspasoValido() As Boolean
-        ErrorProvider1.Dispose()
+        ErrorProvider1.Clear()
         Dim valido As Boolean = True
 
         If Me.Cls.Autorizacion.id = 0 Then

@@ -54,11 +54,29 @@ Public Class AutorizacionesTests
         Assert.Equal("El usuario ya posee esta autorización.", f.ErrorProvider1.GetError(f.btnAgregar))
         elegir("ELIMINAR PARAMETRO", 2)
         Assert.Equal(1, f.dgvTraspasos.Rows.Count)
+        Assert.Equal("", f.ErrorProvider1.GetError(f.btnAgregar))
         Using m As New Mensajes(DialogResult.Yes)
             f.btnConfirmar.PerformClick()
         End Using
         Assert.True(f.IsDisposed)
         Assert.Equal(1L, Consultar("SELECT COUNT(*) FROM usuario_autorizado WHERE usuario_id = 2 AND autorizado_id = 1 AND usuario_autoriza_id = 1 AND vencimiento > inicio"))
+    End Sub
+
+    <Fact>
+    Public Sub FrmTransferirAutorizaciones_FinalizarQuitaElPrestamoDeLasActivas()
+        Dim f As New FrmTransferirAutorizaciones(ClsVariablesSesion.Instancia, False)
+        f.Show()
+        Try
+            Dim antes = f.dgvActivas.Rows.Count
+            f.dgvActivas.CurrentCell = f.dgvActivas.Rows.Cast(Of DataGridViewRow).First(Function(r) r.DataBoundItem.usuario_id = 2 AndAlso r.DataBoundItem.autorizado_id = 4).Cells(0)
+            Using m As New Mensajes(DialogResult.Yes)
+                f.btnFinalizar.PerformClick()
+            End Using
+            Assert.Equal(antes - 1, f.dgvActivas.Rows.Count)
+            Assert.Equal(0L, Consultar("SELECT COUNT(*) FROM usuario_autorizado WHERE usuario_id = 2 AND autorizado_id = 4 AND vencimiento > NOW()"))
+        Finally
+            f.Close()
+        End Try
     End Sub
 
 End Class

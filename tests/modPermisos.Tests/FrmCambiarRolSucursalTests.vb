@@ -27,4 +27,26 @@ Public Class FrmCambiarRolSucursalTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Guardar_SoloAgregaLasSucursalesMarcadasParaEseUsuario()
+        Dim f As New FrmCambiarRolSucursal
+        f.Show()
+        Try
+            f.txtUsuarios.Text = "jperez"
+            f.AsignarSucursalToolStripMenuItem.PerformClick()
+            f.CheckedListBoxSucursal.SetItemChecked(f.CheckedListBoxSucursal.Items.Cast(Of sucursal).ToList.FindIndex(Function(s) s.nombre = "Casa Central"), True)
+            Using m As New Mensajes(DialogResult.Yes)
+                f.btnGuardar.PerformClick()
+                f.txtUsuarios.Text = "mgomez"
+                f.AsignarSucursalToolStripMenuItem.PerformClick()
+                f.btnGuardar.PerformClick()
+            End Using
+            Assert.Equal("1,3", Consultar("SELECT GROUP_CONCAT(sucursal_id ORDER BY sucursal_id) FROM usuario_sucursal WHERE usuario_id = 2"))
+            Assert.Equal("3", Consultar("SELECT GROUP_CONCAT(sucursal_id) FROM usuario_sucursal WHERE usuario_id = 3"))
+        Finally
+            f.Close()
+            Consultar("DELETE FROM usuario_sucursal WHERE usuario_id IN (2, 3) AND sucursal_id = 1")
+        End Try
+    End Sub
+
 End Class
