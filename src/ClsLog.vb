@@ -96,11 +96,13 @@ Public Class ClsLog : Inherits ClsMain
     tarea.Start()
 
     ' Pumps the message loop so the window keeps responding while the query runs on another
-    ' thread. A failure is rethrown as an AggregateException, and then the progress bar is not
-    ' closed.
+    ' thread. A failure closes the progress bar and is rethrown as an AggregateException.
     While tarea.Status <> TaskStatus.RanToCompletion
       Application.DoEvents()
-      If tarea.IsFaulted Then Throw tarea.Exception
+      If tarea.IsFaulted Then
+        ClsL.CerrarBarraProgreso()
+        Throw tarea.Exception
+      End If
     End While
 
     ClsL.CerrarBarraProgreso()

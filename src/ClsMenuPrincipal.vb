@@ -114,10 +114,14 @@ Public Class ClsMenuPrincipal : Inherits ClsMain
                         bDoUpdate = False
                         oTimer = New Threading.Timer(tDelegate, Me, iTIME_INTERVAL, iTIME_INTERVAL)
                     End If
+                    openPop.Dispose()
 
                 Else
-                    ' A required update gives the user no choice, and the timer is left running.
-                    MessageBox.Show("Esta aplicación ha detectado una actualización obligatoria de su actual versión a otra: " & ad.MinimumRequiredVersion.ToString() & ". Se instalará la actualización y se reiniciará la aplicación.", "Actualización requerida", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    ' A required update gives the user no choice. As above, no check fires while the
+                    ' message is open.
+                    oTimer.Dispose()
+                    MessageBox.Show("Esta aplicación ha detectado una actualización obligatoria de su actual versión a otra: " & ad.AvailableVersion.ToString() & ". Se instalará la actualización y se reiniciará la aplicación.", "Actualización requerida", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    oTimer = New Threading.Timer(tDelegate, Me, iTIME_INTERVAL, iTIME_INTERVAL)
                 End If
 
                 ' Realizar actualización

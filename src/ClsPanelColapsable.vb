@@ -101,9 +101,9 @@ Public MustInherit Class ClsPanelColapsable
         Dim hayBuscadorNroComanda As Boolean = parametro.GetValor("BUSCADOR COMANDA", "0", "1=Agrega al menú colapsable la opción de Buscador de Nro de Comanda. 0=No lo agrega.") = 1
         Dim hayBuscadorRemProvCli As Boolean = parametro.GetValor("BUSCADOR REMITO PROVEEDOR CLIENTE", "0", "1=Agrega al menú colapsable la opción de Buscador de Nro de Remito de Proveedor / Cliente. 0=No lo agrega.") = 1
 
-        ' With all nine of these flags off, the method returns before creating the toolbar or the
+        ' With all eleven of these flags off, the method returns before creating the toolbar or the
         ' panel.
-        If Not hayBuscadorMenu And Not hayBuscadorNroOrden And Not hayBuscadorProducto And Not hayBuscadorTrabajo And Not hayBuscadorPresupuesto And Not hayBuscadorFactura And Not hayBuscadorRecibo And Not hayBuscadorTramite And Not hayBuscadorRemProvCli Then Exit Sub
+        If Not hayBuscadorMenu And Not hayBuscadorNroOrden And Not hayBuscadorProducto And Not hayBuscadorTrabajo And Not hayBuscadorPresupuesto And Not hayBuscadorFactura And Not hayBuscadorRecibo And Not hayBuscadorFacturaId And Not hayBuscadorTramite And Not hayBuscadorNroComanda And Not hayBuscadorRemProvCli Then Exit Sub
 
         ' X is the left margin of every row, Y is the running top of the next row, and sep is the
         ' row step.
@@ -488,9 +488,10 @@ Public MustInherit Class ClsPanelColapsable
     End Sub
     Private Sub cbxBuscadorMenu_KeyDown(sender As Object, e As KeyEventArgs)
 
-        If e.KeyCode = Keys.Enter Then
+        ' Enter with no item chosen does nothing.
+        If e.KeyCode = Keys.Enter AndAlso cbxBuscadorMenu.SelectedItem IsNot Nothing Then
 
-            ' Expects a selected item bound to a DatoItem.
+            ' The selected item is bound to a DatoItem.
             Dim row As DatoItem = cbxBuscadorMenu.SelectedItem.DataBoundItem
 
             Dim menu As ToolStripMenuItem = row.MenuItem
@@ -667,7 +668,6 @@ Public MustInherit Class ClsPanelColapsable
             .Parent = pnlAccesoRapido
             .Location = New System.Drawing.Point(X, Y)
             .Width = 152
-            AddHandler .KeyPress, AddressOf txtFactura_KeyPress
         End With
 
         pnlAccesoRapido.Controls.Add(txtFactura)
@@ -1002,8 +1002,10 @@ Public MustInherit Class ClsPanelColapsable
         If e.KeyChar = Microsoft.VisualBasic.ChrW(Keys.Enter) Then
 
             Dim Fac As New factura
-            ' CInt throws InvalidCastException on empty or non-numeric text.
-            Fac.FillByfactura(CInt(txtFacturaID.Text.Trim), ClsVariablesSesion.Instancia.getConn)
+            ' Empty or non-numeric text searches id 0, which is never found.
+            Dim id As Integer
+            Integer.TryParse(txtFacturaID.Text.Trim, id)
+            Fac.FillByfactura(id, ClsVariablesSesion.Instancia.getConn)
             DibujarMenuFacturaId(Fac)
         End If
 
@@ -1014,16 +1016,18 @@ Public MustInherit Class ClsPanelColapsable
 
         cmsFacturaId.Items.Clear()
 
-        ' Exactly one item is built, for the factura passed in.
-        btnItem = New ToolStripMenuItem
-        btnItem.Name = "btnItem" & cmsFacturas.Items.Count + 1
-        btnItem.Text = "(" & Fac.id & ") " & Fac.v_PrefijoTipoNro & " " & Fac.AyNentidad
+        ' One item is built for the factura passed in, when it was found.
+        If Fac.id > 0 Then
+            btnItem = New ToolStripMenuItem
+            btnItem.Name = "btnItem" & cmsFacturas.Items.Count + 1
+            btnItem.Text = "(" & Fac.id & ") " & Fac.v_PrefijoTipoNro & " " & Fac.AyNentidad
 
-        btnItem.Image = My.Resources.Resources.client
-        btnItem.Tag = Fac
+            btnItem.Image = My.Resources.Resources.client
+            btnItem.Tag = Fac
 
-        AddHandler btnItem.Click, AddressOf btnItemFacturaID_Click
-        cmsFacturaId.Items.Add(btnItem)
+            AddHandler btnItem.Click, AddressOf btnItemFacturaID_Click
+            cmsFacturaId.Items.Add(btnItem)
+        End If
 
 
         If cmsFacturaId.Items.Count > 0 Then
@@ -1066,7 +1070,6 @@ Public MustInherit Class ClsPanelColapsable
             .Parent = pnlAccesoRapido
             .Location = New System.Drawing.Point(X, Y)
             .Width = 152
-            AddHandler .KeyPress, AddressOf txtRemitoProveedorCliente_KeyPress
         End With
 
         pnlAccesoRapido.Controls.Add(txtRemitoProveedorCliente)

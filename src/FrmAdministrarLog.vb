@@ -162,7 +162,6 @@ Public Class FrmAdministrarLog
             Cls.BuscarLog(cbxBusTipoFecha.Text, dtpBusDesde.Value, dtpBusHasta.Value, cbxBusTipoUsuario.Text, usu, Cls.lstLogCategoriaSel, txtBusDetalle.Text,
                           TriEstado(cbxBusSupervisado), TriEstado(cbxBusAuditado), TriEstado(cbxNotificadoUsuario), TriEstado(cbxNotificadoCoordinador))
         Catch ex As Exception
-            Cls.ClsL.CerrarBarraProgreso()
             MessageBox.Show("Ha ocurrido un error." & vbCrLf & ex.GetBaseException.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End Try

@@ -245,8 +245,8 @@ Public Class FrmCambiarRolSucursal
                 ' rather than wiped.
                 For Each suc As sucursal In CheckedListBoxSucursal.Items
                     If borrados_sucA Then
-                        'borro todas las sucursales
-                        For Each u In usuario_sucursal.FillListByUsuario(cls.Usuario.id, ClsVariablesSesion.Instancia.getConn)
+                        'borro las sucursales del listado; las que no puede asignar quedan
+                        For Each u In usuario_sucursal.FillListByUsuario(cls.Usuario.id, ClsVariablesSesion.Instancia.getConn).Where(Function(x) CheckedListBoxSucursal.Items.Cast(Of sucursal).Any(Function(s) s.id = x.sucursal_id))
                             u.Delete(ClsVariablesSesion.Instancia.getConn, cls.gettrn)
                         Next
                         borrados_sucA = False
@@ -281,8 +281,8 @@ Public Class FrmCambiarRolSucursal
                 ' they are.
                 For Each rolItem As rol In CheckedListBoxRol.Items
                     If borrados_rolA Then
-                        'borro todos los roles
-                        For Each u In usuario_rol.FillListByUsuario(cls.Usuario.id, ClsVariablesSesion.Instancia.getConn)
+                        'borro los roles del listado; los que no puede asignar quedan
+                        For Each u In usuario_rol.FillListByUsuario(cls.Usuario.id, ClsVariablesSesion.Instancia.getConn).Where(Function(x) CheckedListBoxRol.Items.Cast(Of rol).Any(Function(r) r.id = x.rol_id))
 
                             u.Delete(ClsVariablesSesion.Instancia.getConn, cls.gettrn)
                         Next
@@ -382,6 +382,8 @@ Public Class FrmCambiarRolSucursal
                 ClsEnumerados.Instancia.lst_Usuario_Sucursal = Nothing
                 ClsEnumerados.Instancia.Usuario_Roles = Nothing
                 ClsEnumerados.Instancia.lst_Usuario = Nothing
+                ' Read again, so a log category created by this save is found by the next one.
+                ClsEnumerados.Instancia.lstLogCategoria = Nothing
 
                 ' Cleared before the list boxes and the search box, so rebinding the grid raises
                 ' no unsaved-changes prompt.

@@ -303,6 +303,8 @@ Public Class FrmFormulario
                     btnCancelar_Click(Nothing, Nothing)
                 Catch ex As Exception
                     cls.gettrn.Rollback()
+                    ' Not deleted: a later save of this entry updates it.
+                    cls.Formulario.EstadoFila = " "c
                     MessageBox.Show("Ha ocurrido un error." & vbNewLine & ex.Message)
                 End Try
             End If

@@ -143,6 +143,7 @@ Public Class FrmFormularioGrupo
                 Habilitar(False)
                 crearArbol()
             Catch ex As Exception
+                Cls.gettrn.Rollback()
                 MessageBox.Show(ex.Message)
             End Try
         Else

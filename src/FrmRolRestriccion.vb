@@ -277,7 +277,7 @@ Public Class FrmRolRestriccion
     End Sub
 
     Private Sub QuitarToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles QuitarToolStripMenuItem.Click
-        If MessageBox.Show("Esta seguro que desea eliminar la linea?", "Quitar", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
+        If Me.dgvRestriccionLinea.CurrentRow IsNot Nothing AndAlso MessageBox.Show("Esta seguro que desea eliminar la linea?", "Quitar", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
             Me.Cls.RolRestriccion.lstRolRestriccionLinea.Remove(Me.dgvRestriccionLinea.CurrentRow.DataBoundItem)
             Me.BSRolRestriccionLinea.ResetBindings(False)
         End If

@@ -150,6 +150,7 @@ Public Class FrmRoles
             If Me.Cls.Rol.id = DirectCast(dgvRol.CurrentRow.DataBoundItem, rol).id Then
                 Dim popUp As New popUpRol(Cls.Rol, True)
                 Dim answer = popUp.ShowDialog()
+                popUp.Dispose()
 
                 If answer = DialogResult.OK Then
                     If Me.Cls.EliminarRol() Then

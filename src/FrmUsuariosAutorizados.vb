@@ -177,7 +177,7 @@ Public Class FrmUsuariosAutorizados
     End Sub
 
     ''' <summary>
-    ''' Reads dgvAutorizaciones.CurrentRow; does nothing before Load has bound the grid.
+    ''' Reads dgvAutorizaciones.CurrentRow; does nothing while the grid has no current row.
     ''' </summary>
     Private Sub AutorizacionSeleccionada()
         If dgvAutorizaciones.CurrentRow Is Nothing Then Exit Sub
@@ -297,6 +297,7 @@ Public Class FrmUsuariosAutorizados
     End Sub
 
     Private Sub UsuarioSeleccionado()
+        If dgvUsuarios.CurrentRow Is Nothing Then Exit Sub
         Cls.Usuario = dgvUsuarios.CurrentRow.DataBoundItem
         gbxAutorizacionesUsuario.Text = String.Format("Autorizaciones del Usuario: {0}", Cls.Usuario.ApeyNom)
 

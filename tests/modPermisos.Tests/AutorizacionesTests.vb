@@ -42,6 +42,18 @@ Public Class AutorizacionesTests
     End Sub
 
     <Fact>
+    Public Sub FrmUsuariosAutorizados_LosBuscadoresDeCandidatosConLaGrillaVacia()
+        Using f As New FrmUsuariosAutorizados
+            f.Show()
+            f.txtBuscarAutorizacion.Text = "zzzz"
+            f.txtBuscarUsuarioNoAutorizado.Text = "a"
+            f.txtBuscarUsuario.Text = "zzzz"
+            f.txtBuscarAutorizacionNoUsuario.Text = "a"
+            Assert.Equal(0, f.dgvAutorizaciones.Rows.Count + f.dgvUsuarios.Rows.Count)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub FrmTransferirAutorizaciones_PrestaUnaPropiaYRechazaLaQueElUsuarioYaTiene()
         Dim f As New FrmTransferirAutorizaciones
         f.Show()

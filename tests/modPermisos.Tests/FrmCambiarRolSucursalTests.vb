@@ -49,4 +49,24 @@ Public Class FrmCambiarRolSucursalTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Guardar_ConservaLasSucursalesYRolesQueNoPuedeAsignar()
+        Consultar("INSERT INTO usuario_sucursal (usuario_id, sucursal_id) VALUES (3, 4); INSERT INTO rol (id, nombre) VALUES (9, 'AUDITOR'); INSERT INTO usuario_rol (usuario_id, rol_id) VALUES (3, 9)")
+        Dim f As New FrmCambiarRolSucursal
+        f.Show()
+        Try
+            f.txtUsuarios.Text = "mgomez"
+            f.AsignarSucursalToolStripMenuItem.PerformClick()
+            f.FormulariosDelRolSucursalToolStripMenuItem.PerformClick()
+            Using m As New Mensajes(DialogResult.Yes)
+                f.btnGuardar.PerformClick()
+            End Using
+            Assert.Equal("3,4", Consultar("SELECT GROUP_CONCAT(sucursal_id ORDER BY sucursal_id) FROM usuario_sucursal WHERE usuario_id = 3"))
+            Assert.Equal("2,3,9", Consultar("SELECT GROUP_CONCAT(rol_id ORDER BY rol_id) FROM usuario_rol WHERE usuario_id = 3"))
+        Finally
+            f.Close()
+            Consultar("DELETE FROM usuario_sucursal WHERE usuario_id = 3 AND sucursal_id = 4; DELETE FROM rol WHERE id = 9; DELETE FROM usuario_rol WHERE rol_id = 9")
+        End Try
+    End Sub
+
 End Class

@@ -60,6 +60,10 @@ Public Class MDIPruebaTests
             Dim panel As New ClsPanelBuscador
             panel.CrearPanelColapsable(mdi)
             Assert.Contains("Seguridad -> Autorizaciones -> Usuarios autorizados", CType(Miembro(panel, "cbxBuscadorMenu").DataSource, List(Of ClsPanelColapsable.DatoItem)).Select(Function(d) d.Nombre))
+            ' Enter with no function chosen does nothing.
+            Dim cbx As ComboBox = Miembro(panel, "cbxBuscadorMenu")
+            cbx.SelectedIndex = -1
+            GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(cbx, {New KeyEventArgs(Keys.Enter)})
 
             Assert.Equal({1, 2}, Buscar(panel, "txtNroOrden", "123").Select(Function(o) CType(o, orden).sucursal_id))
             Assert.Equal({"0002-00000078"}, Buscar(panel, "txtPresupuesto", "78").Select(Function(p) CType(p, presupuesto).nro_presupuesto))
@@ -77,6 +81,23 @@ Public Class MDIPruebaTests
             Assert.Equal({"López, Marta"}, Buscar(panel, "txtRemitoProveedorCliente", "89").Select(Function(r) CType(r, remito).EntidadDestino.ApeyNom))
             Assert.Empty(Buscar(panel, "txtRemitoProveedorCliente", "7-89"))
         Finally
+            mdi.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Buscadores_ConSoloElDeFacturaIdSeArmaYSinNumeroNoLaEncuentra()
+        Dim encendidos = ClsEnumerados.Instancia.lst_Parametros.FindAll(Function(p) p.nombre.StartsWith("BUSCADOR ") AndAlso p.valor = "1")
+        Dim mdi As New MDIPrueba
+        mdi.Show()
+        Try
+            encendidos.ForEach(Sub(p) p.valor = If(p.nombre = "BUSCADOR FACTURA ID", "1", "0"))
+            Dim panel As New ClsPanelBuscador
+            panel.CrearPanelColapsable(mdi)
+            Assert.Empty(Buscar(panel, "txtFacturaID", ""))
+            Assert.Equal("No se encontró la factura.", CType(GetType(ClsPanelColapsable).GetField("lblFacturaID", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(panel), Label).Text)
+        Finally
+            encendidos.ForEach(Sub(p) p.valor = "1")
             mdi.Close()
         End Try
     End Sub

@@ -57,6 +57,13 @@ Public Class RestriccionTests
             f.dgvRestriccionLinea.CurrentCell = f.dgvRestriccionLinea.Rows(2).Cells(0)
             f.dgvRolRestriccion.CurrentCell = f.dgvRolRestriccion.Rows.Cast(Of DataGridViewRow).First(Function(r) r.DataBoundItem.id = 3).Cells(0)
             Assert.Equal(1, f.dgvRestriccionLinea.Rows.Count)
+
+            ' A new restriction has no line to remove: Quitar asks nothing.
+            f.btnNuevo.PerformClick()
+            Using m As New Mensajes(DialogResult.Yes)
+                f.QuitarToolStripMenuItem.PerformClick()
+                Assert.Empty(m.Textos)
+            End Using
         Finally
             f.Close()
         End Try
