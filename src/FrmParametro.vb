@@ -271,18 +271,18 @@ Public Class FrmParametro
                     If .aplicable.Trim.Length = 0 Then .aplicable = vlstFiltroAplicable
                 End If
             End With
-            Dim _error = False
+            Dim ok = False
             Me.Cls.IniciarTrn()
             Try
                 Me.Cls.SaveParametro()
                 Me.Cls.gettrn.Commit()
-                _error = True
+                ok = True
             Catch ex As Exception
                 Me.Cls.gettrn.Rollback()
                 MessageBox.Show(ex.Message)
             End Try
 
-            If _error Then
+            If ok Then
                 Me.MostrarGrupos()
                 Me.Filtrar()
                 Me.Habilitar(False)
