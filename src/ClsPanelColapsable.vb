@@ -40,7 +40,7 @@ Public MustInherit Class ClsPanelColapsable
     Protected Friend WithEvents btnAbrirBuscadorGrilla As ToolStripMenuItem
     Protected Friend WithEvents lklFactura As New LinkLabel
     Protected Friend WithEvents lklRemitoProveedorCliente As New LinkLabel
-    Protected Friend WithEvents dtpTicketProv As New DateTimePicker
+    Protected Friend WithEvents dtpTicketProf As New DateTimePicker
     Protected Friend WithEvents btnAcceso As ToolStripButton
     Protected Friend WithEvents cbxBuscadorMenu As New Telerik.WinControls.UI.RadDropDownList
 
@@ -256,7 +256,7 @@ Public MustInherit Class ClsPanelColapsable
 
         ' Enter in the date picker runs the same ticket search, so a changed date can be confirmed
         ' without leaving the picker.
-        AddHandler dtpTicketProv.KeyPress, AddressOf txtTicketProf_KeyPress
+        AddHandler dtpTicketProf.KeyPress, AddressOf txtTicketProf_KeyPress
 
 
         AddHandler txtRemitoProveedorCliente.KeyPress, AddressOf txtRemitoProveedorCliente_KeyPress
@@ -813,7 +813,7 @@ Public MustInherit Class ClsPanelColapsable
 
             ' The picker's date is part of every ticket search; it starts at the session's current
             ' date.
-            Dim fechaTicketProf As Date = dtpTicketProv.Value
+            Dim fechaTicketProf As Date = dtpTicketProf.Value
             lstF = factura.FillListByTicketProforma(ClsVariablesSesion.Instancia.getConn, lstStrTickProf, fechaTicketProf)
 
 
@@ -828,9 +828,9 @@ Public MustInherit Class ClsPanelColapsable
     ''' </summary>
     Private Sub AgregarFechaTicketProf()
 
-        dtpTicketProv = New DateTimePicker
+        dtpTicketProf = New DateTimePicker
 
-        With dtpTicketProv
+        With dtpTicketProf
             .Format = DateTimePickerFormat.Short
             .Parent = pnlAccesoRapido
             .Width = 90
