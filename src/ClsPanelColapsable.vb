@@ -342,7 +342,6 @@ Public MustInherit Class ClsPanelColapsable
         ' MDI form's main menu, not from frm.
         ObtenerItemsMenu()
         cbxBuscadorMenu = New Telerik.WinControls.UI.RadDropDownList
-        Dim frmMDI As Form = ClsVariablesSesion.Instancia.GetMDI
 
         With cbxBuscadorMenu
             .FormattingEnabled = True
