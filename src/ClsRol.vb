@@ -91,8 +91,6 @@ Public Class ClsRol : Inherits ClsMain
     IniciarTrn()
 
     Try
-      Dim msgUsuarios = ""
-
       ' Written first in the same transaction, so the entry is kept only if the delete commits.
       Dim l As New log("ELIMINACION ROL", "rol", "Rol eliminado: " & Rol.nombre)
       l.setAdicional("id", Rol.id)
