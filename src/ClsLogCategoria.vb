@@ -144,9 +144,7 @@ Public Class ClsLogCategoria
                 lst.AddRange(rub.getAdicionales("log_categoria"))
             End If
         Next
-        Dim lst2 As List(Of IGrouping(Of String, String)) = lst.GroupBy(Function(x) x).ToList
-        Dim res As Boolean = lst2.Exists(Function(x) CInt(x.Key) = Me.LogCategoria.id)
-        Return res
+        Return lst.GroupBy(Function(x) x).ToList.Exists(Function(x) CInt(x.Key) = Me.LogCategoria.id)
     End Function
 
     Friend Function SePuedeEliminar(ByVal logCategoria As log_categoria, ByVal mostrarMensaje As Boolean) As Boolean
