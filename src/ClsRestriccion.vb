@@ -58,52 +58,46 @@ Public Class ClsRestriccion : Inherits ClsMain
   ''' roll it back.
   ''' </summary>
   Sub PreservarRolRestriccion()
-    Dim _RolRestriccion As rol_restriccion = RolRestriccion
-
     ' Runs before the state branch, so the saved lines always match lstRolRestriccionLinea
     ' instead of being merged with stored ones.
-    _RolRestriccion.DeleteLineas(getConn, gettrn)
+    RolRestriccion.DeleteLineas(getConn, gettrn)
 
-    If _RolRestriccion.EstadoFila = "N" Then
-      _RolRestriccion.Insert(getConn, gettrn)
-    ElseIf _RolRestriccion.EstadoFila = "U" Then
-      _RolRestriccion.Update(getConn, gettrn)
-    ElseIf _RolRestriccion.EstadoFila = "D" Then
-      _RolRestriccion.Delete(getConn, gettrn)
+    If RolRestriccion.EstadoFila = "N" Then
+      RolRestriccion.Insert(getConn, gettrn)
+    ElseIf RolRestriccion.EstadoFila = "U" Then
+      RolRestriccion.Update(getConn, gettrn)
+    ElseIf RolRestriccion.EstadoFila = "D" Then
+      RolRestriccion.Delete(getConn, gettrn)
     Else
       ' Any state other than N, U or D, including an unset one, goes through InsertUpdate.
-      _RolRestriccion.InsertUpdate(getConn, gettrn)
+      RolRestriccion.InsertUpdate(getConn, gettrn)
     End If
 
     ' A deleted role gets no lines written back.
-    If _RolRestriccion.EstadoFila <> "D" Then
-      For Each l As rol_restriccion_linea In _RolRestriccion.lstRolRestriccionLinea
+    If RolRestriccion.EstadoFila <> "D" Then
+      For Each l As rol_restriccion_linea In RolRestriccion.lstRolRestriccionLinea
         ' Assigned after the parent is saved, so each line takes the id the role has at that
         ' point.
-        l.rol_restriccion_id = _RolRestriccion.id
+        l.rol_restriccion_id = RolRestriccion.id
         l.Insert(getConn, gettrn)
       Next
     End If
 
-    _RolRestriccion = Nothing
     ' Dropped so the shared list is not read with the rows from before this save.
     ClsEnumerados.Instancia.lst_RolRestriccion = Nothing
   End Sub
 
   Sub PreservarRolRestriccionSeccion()
-    Dim _RolRestriccionSeccion As rol_restriccion_seccion = RolRestriccionSeccion
-
-    If _RolRestriccionSeccion.EstadoFila = "N" Then
-      _RolRestriccionSeccion.Insert(getConn, gettrn)
-    ElseIf _RolRestriccionSeccion.EstadoFila = "U" Then
-      _RolRestriccionSeccion.Update(getConn, gettrn)
-    ElseIf _RolRestriccionSeccion.EstadoFila = "D" Then
-      _RolRestriccionSeccion.Delete(getConn, gettrn)
+    If RolRestriccionSeccion.EstadoFila = "N" Then
+      RolRestriccionSeccion.Insert(getConn, gettrn)
+    ElseIf RolRestriccionSeccion.EstadoFila = "U" Then
+      RolRestriccionSeccion.Update(getConn, gettrn)
+    ElseIf RolRestriccionSeccion.EstadoFila = "D" Then
+      RolRestriccionSeccion.Delete(getConn, gettrn)
     Else
-      _RolRestriccionSeccion.InsertUpdate(getConn, gettrn)
+      RolRestriccionSeccion.InsertUpdate(getConn, gettrn)
     End If
 
-    _RolRestriccionSeccion = Nothing
     ClsEnumerados.Instancia.lst_RolRestriccionSeccion = Nothing
   End Sub
 

@@ -64,17 +64,13 @@ Public Class ClsSettings : Inherits ClsMain
   ''' role saves, a row in any state other than N, U or D is not written.
   ''' </summary>
   Sub SaveParametro()
-    Dim _Parametro As parametro = Me.Parametro
-
-    If _Parametro.EstadoFila = "N" Then
-      _Parametro.Insert(getConn, gettrn)
-    ElseIf _Parametro.EstadoFila = "U" Then
-      _Parametro.Update(getConn, gettrn)
-    ElseIf _Parametro.EstadoFila = "D" Then
-      _Parametro.Delete(getConn, gettrn)
+    If Parametro.EstadoFila = "N" Then
+      Parametro.Insert(getConn, gettrn)
+    ElseIf Parametro.EstadoFila = "U" Then
+      Parametro.Update(getConn, gettrn)
+    ElseIf Parametro.EstadoFila = "D" Then
+      Parametro.Delete(getConn, gettrn)
     End If
-
-    _Parametro = Nothing
 
     ' Cleared so the shared parameter list is not read with the values from before this save.
     ClsEnumerados.Instancia.lst_Parametros = Nothing
