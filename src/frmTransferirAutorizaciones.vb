@@ -82,7 +82,7 @@ Public Class FrmTransferirAutorizaciones
         Me.Cls.lstAutorizacion =
             ClsVariablesSesion.Instancia.Usuario.lst_usuarioAutorizado.FindAll(Function(x) _
                                                             x.Autorizacion.activo And
-                                                            x.vencimiento = "1900-01-01 00:00:00").Select(Function(x) x.Autorizacion).ToList
+                                                            x.vencimiento = usuario_autorizado.Permanente).Select(Function(x) x.Autorizacion).ToList
         ' One instant is taken for the whole filter, so every row is compared against the same
         ' time.
         Dim ahora As Date = Cls.FechaHora
@@ -93,7 +93,7 @@ Public Class FrmTransferirAutorizaciones
                 Function(x) x.Usuario.lst_UsuarioSucursal.Exists(Function(y) y.Sucursal.empresa_id = ClsVariablesSesion.Instancia.Empresa.id) _
                               And (verTodas OrElse x.usuario_autoriza_id = ClsVariablesSesion.Instancia.Usuario.id) _
                               And x.Autorizacion.activo _
-                              And x.vencimiento <> "1900-01-01 00:00:00" _
+                              And x.vencimiento <> usuario_autorizado.Permanente _
                               And x.vencimiento > ahora)
         CargarAutorizaciones()
     End Sub
@@ -192,7 +192,7 @@ Public Class FrmTransferirAutorizaciones
                     Function(x)
                         Return x.usuario_id = .usuario_id And
                             x.autorizado_id = .autorizado_id And
-                            (x.vencimiento = "1900-01-01 00:00:00" Or x.vencimiento > Me.Cls.FechaHora)
+                            (x.vencimiento = usuario_autorizado.Permanente Or x.vencimiento > Me.Cls.FechaHora)
                     End Function) Then
                     Me.ErrorProvider1.SetError(Me.btnAgregar, "El usuario ya posee esta autorización.")
                     valido = False
@@ -200,7 +200,7 @@ Public Class FrmTransferirAutorizaciones
                     Function(x)
                         Return x.usuario_id = .usuario_id And
                             x.autorizado_id = .autorizado_id And
-                            (x.vencimiento = "1900-01-01 00:00:00" Or x.vencimiento > Me.Cls.FechaHora)
+                            (x.vencimiento = usuario_autorizado.Permanente Or x.vencimiento > Me.Cls.FechaHora)
                     End Function) Then
                     Me.ErrorProvider1.SetError(Me.btnAgregar, "Ya se agregó esta autorización al usuario.")
                     valido = False
